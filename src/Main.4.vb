@@ -166,6 +166,7 @@ Partial Public Class Main
                 GoTo étape2
             End If
         ElseIf rbFF.Checked Then
+            ClearDragHint()
             If lbFF.Items.Count < 1 Then
                 MsgBox(GetWord("sel_ff1"), MsgBoxStyle.Information)
                 GoTo étape2
@@ -311,6 +312,88 @@ Partial Public Class Main
         lPrompt.Text = GetWord("load_result2")
         lProgText.Text = "7/8: " & GetWord("loading")
         lProgText.Width = pProgress.Width / 4 * 3.5
+        ListResult()
+        ' No sound plays when Tag has already been set back to "S" during the run.
+        If FileIO.FileSystem.FileExists(My.Settings.play_sound) AndAlso lFind.Tag.ToString <> "S" Then My.Computer.Audio.Play(My.Settings.play_sound)
+
+        lPrompt.Text = GetWord("done")
+        lProgText.Text = "100%: " & GetWord("done")
+        lProgText.Width = pProgress.Width
+
+        With Result
+            Dim s1, s2, s3, s4 As String
+            s1 = String.Empty
+            s2 = String.Empty
+            s3 = String.Empty
+            s4 = String.Empty
+            If scannedFiles = 1 Then
+                s1 = GetWord("file1")
+            Else
+                s1 = GetWord("files")
+            End If
+            If scannedFolders = 1 Then
+                s2 = GetWord("folder")
+            Else
+                s2 = GetWord("folders")
+            End If
+            If .tlv.Items.Count = 1 Then
+                s3 = GetWord("dup_file")
+            Else
+                s3 = GetWord("dup_files")
+            End If
+            If finalResult.Count = 1 Then
+                s4 = GetWord("group")
+            Else
+                s4 = GetWord("groups")
+            End If
+            .lSScanned.Text = IntelligentSize(scannedSize) & ", " & Format(scannedFiles, "#,0") & " " & s1 & ", " & Format(scannedFolders, "#,0") & " " & s2
+            .lSFound.Text = IntelligentSize(dupSize) & ", " & Format(.tlv.Items.Count, "#,0") & " " & s3 & ", " & Format(finalResult.Count, "#,0") & " " & s4
+            .lSFiltered.Text = .lSFound.Text
+            _seconds += Math.Abs(DateDiff(DateInterval.Second, _startTime, Now))
+            ' Exactly 1 second uses the singular text, 60 to 62 seconds a single fixed phrase, and
+            ' 63 or more is shown in minutes. For example, 150 seconds is shown as 2.5.
+            If _seconds < 1 Then
+                .lSDone.Text = CStr(_seconds) & GetWord("did_time2")
+            ElseIf _seconds < 2 Then
+                .lSDone.Text = CStr(_seconds) & GetWord("did_time")
+            ElseIf _seconds < 60 Then
+                .lSDone.Text = CStr(_seconds) & GetWord("did_time2")
+            ElseIf _seconds < 63 Then
+                .lSDone.Text = GetWord("did_time3")
+            Else
+                .lSDone.Text = Format((_seconds / 60), "#.#") & GetWord("did_time4")
+            End If
+            .Text = GetWord("result_title")
+            Me.Tag = "L"
+            ' The main form is restored before the result dialog opens, because ShowDialog blocks
+            ' until that dialog closes.
+            RestoreMainUI()
+            .ShowDialog(Me)
+        End With
+        Exit Sub
+
+' A malformed list is replaced by the box's tooltip text and focused. erreur jumps to étape2,
+' while erreur2 simply falls through to it.
+erreur:
+        MsgBox(GetWord("wrong_ext"), MsgBoxStyle.Information)
+        tbTS.Text = tt.GetToolTip(tbTS)
+        tbTS.Select()
+        GoTo étape2
+erreur2:
+        MsgBox(GetWord("wrong_ext"), MsgBoxStyle.Information)
+        tbTE.Text = tt.GetToolTip(tbTE)
+        tbTE.Select()
+étape2:
+        RestoreMainUI()
+    End Sub
+
+    ''' <summary>
+    ''' Lists finalResult in Result.tlv, group by group, with the smart selection's checks.
+    ''' </summary>
+    Friend Sub ListResult()
+        If Not startPath Like "*Debug" Then
+            On Error Resume Next
+        End If
         ' isGray flips after each group so that alternate groups are drawn in blue.
         Dim isGray As Boolean = False
         Dim _files As New List(Of String)
@@ -431,78 +514,6 @@ jump1:
             Next
         End If
         Result.tlv.EndUpdate()
-        ' No sound plays when Tag has already been set back to "S" during the run.
-        If FileIO.FileSystem.FileExists(My.Settings.play_sound) AndAlso lFind.Tag.ToString <> "S" Then My.Computer.Audio.Play(My.Settings.play_sound)
-
-        lPrompt.Text = GetWord("done")
-        lProgText.Text = "100%: " & GetWord("done")
-        lProgText.Width = pProgress.Width
-
-        With Result
-            Dim s1, s2, s3, s4 As String
-            s1 = String.Empty
-            s2 = String.Empty
-            s3 = String.Empty
-            s4 = String.Empty
-            If scannedFiles = 1 Then
-                s1 = GetWord("file1")
-            Else
-                s1 = GetWord("files")
-            End If
-            If scannedFolders = 1 Then
-                s2 = GetWord("folder")
-            Else
-                s2 = GetWord("folders")
-            End If
-            If .tlv.Items.Count = 1 Then
-                s3 = GetWord("dup_file")
-            Else
-                s3 = GetWord("dup_files")
-            End If
-            If finalResult.Count = 1 Then
-                s4 = GetWord("group")
-            Else
-                s4 = GetWord("groups")
-            End If
-            .lSScanned.Text = IntelligentSize(scannedSize) & ", " & Format(scannedFiles, "#,0") & " " & s1 & ", " & Format(scannedFolders, "#,0") & " " & s2
-            .lSFound.Text = IntelligentSize(dupSize) & ", " & Format(.tlv.Items.Count, "#,0") & " " & s3 & ", " & Format(finalResult.Count, "#,0") & " " & s4
-            .lSFiltered.Text = .lSFound.Text
-            _seconds += Math.Abs(DateDiff(DateInterval.Second, _startTime, Now))
-            ' Exactly 1 second uses the singular text, 60 to 62 seconds a single fixed phrase, and
-            ' 63 or more is shown in minutes. For example, 150 seconds is shown as 2.5.
-            If _seconds < 1 Then
-                .lSDone.Text = CStr(_seconds) & GetWord("did_time2")
-            ElseIf _seconds < 2 Then
-                .lSDone.Text = CStr(_seconds) & GetWord("did_time")
-            ElseIf _seconds < 60 Then
-                .lSDone.Text = CStr(_seconds) & GetWord("did_time2")
-            ElseIf _seconds < 63 Then
-                .lSDone.Text = GetWord("did_time3")
-            Else
-                .lSDone.Text = Format((_seconds / 60), "#.#") & GetWord("did_time4")
-            End If
-            .Text = GetWord("result_title")
-            Me.Tag = "L"
-            ' The main form is restored before the result dialog opens, because ShowDialog blocks
-            ' until that dialog closes.
-            RestoreMainUI()
-            .ShowDialog(Me)
-        End With
-        Exit Sub
-
-' A malformed list is replaced by the box's tooltip text and focused. erreur jumps to étape2,
-' while erreur2 simply falls through to it.
-erreur:
-        MsgBox(GetWord("wrong_ext"), MsgBoxStyle.Information)
-        tbTS.Text = tt.GetToolTip(tbTS)
-        tbTS.Select()
-        GoTo étape2
-erreur2:
-        MsgBox(GetWord("wrong_ext"), MsgBoxStyle.Information)
-        tbTE.Text = tt.GetToolTip(tbTE)
-        tbTE.Select()
-étape2:
-        RestoreMainUI()
     End Sub
 
     ''' <summary>

@@ -177,6 +177,7 @@ Partial Public Class Main
             On Error Resume Next
         End If
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            ClearDragHint()
             Dim Files() As String = DirectCast(e.Data.GetData(DataFormats.FileDrop), String())
             For Each strFile As String In Files
                 ' The check is case-insensitive against existing items. It also covers paths added
@@ -194,6 +195,14 @@ Nxt_File:
         ' rbFF is selected only if at least one new path was added. A drop made up only of
         ' duplicates leaves it unchanged.
         If drct Then rbFF.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' Takes out the drag hint that LoadLangText puts into an empty lbFF, so it is not taken for a
+    ''' path.
+    ''' </summary>
+    Friend Sub ClearDragHint()
+        If lbFF.Items.Count = 1 AndAlso lbFF.Items.Item(0).ToString = GetWord("sup_drag") Then lbFF.Items.Clear()
     End Sub
 
 End Class

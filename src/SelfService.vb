@@ -920,4 +920,16 @@ nextKey:
             MsgBox(GetWord("congratulation"), MsgBoxStyle.Information)
         End If
     End Sub
+
+    ''' <summary>
+    ''' Each control's AccessibleDescription key gives its text, on a secondary
+    ''' form and everything it holds.
+    ''' </summary>
+    Public Sub LoadFormText(c As Control)
+        If c.AccessibleDescription IsNot Nothing AndAlso c.AccessibleDescription.Length > 0 Then c.Text = GetWord(c.AccessibleDescription)
+
+        For Each child As Control In c.Controls
+            LoadFormText(child)
+        Next
+    End Sub
 End Module
