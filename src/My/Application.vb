@@ -22,7 +22,7 @@ Namespace My
         End Sub
 
         Private Sub MyApplication_Startup(sender As Object, e As StartupEventArgs) Handles Me.Startup
-            startPath = Info.DirectoryPath
+            startPath = IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location)
             UpgradeSettings()
             ' InitSettings gives created its first value, so an empty one means a first run.
             If My.Settings.created.Length < 1 Then InitSettings()
