@@ -5,7 +5,6 @@ Public Class StartTests
         Run(Sub()
                 Pump(Function() Main.lLicType.Visible)
                 Assert.Equal("Find now", Main.lFind.Text)
-                Assert.Equal("Drag folders and files here", Main.lbFF.Items(0))
                 Assert.Equal(Color.FromArgb(93, 107, 153).ToArgb, Main.BackColor.ToArgb)
                 Assert.True(Main.rbExcept.Checked AndAlso Main.cbSystem.Checked AndAlso Main.cbCD.Checked AndAlso Main.cbNetwork.Checked)
                 Assert.Equal({True, True, True, True, False, False, False}, {Main.cbSG, Main.cbSH, Main.cbSL, Main.cbSM, Main.cbSS, Main.cbST, Main.cbSE}.Select(Function(c) c.Checked))

@@ -122,9 +122,9 @@ Public Module UI
 
     ''' <summary>
     ''' Runs action; each dialog that opens meanwhile is handed to the next answer: a
-    ''' DialogResult closes it with that result, a String is typed into its text box and OKed, an
-    ''' Action(Of Form) works it and closes it. Returns what each dialog said: a message box's
-    ''' message, else the form's Name.
+    ''' DialogResult closes it with that result; a String is typed into its text box, or a file
+    ''' dialog's file name, and accepted; an Action(Of Form) works it and closes it. Returns what
+    ''' each dialog said: a message box's message, else the form's Name.
     ''' </summary>
     Public Function Answering(action As Action, ParamArray answers() As Object) As List(Of String)
         Dim said As New List(Of String)
@@ -132,24 +132,26 @@ Public Module UI
         Using t As New Windows.Forms.Timer With {.Interval = 50}
             AddHandler t.Tick,
                 Sub()
-                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                        If Not f.Modal OrElse Not f.Visible Then
-                            open.Remove(f)
-                        ElseIf open.Add(f) Then
-                            Dim message As FieldInfo = f.GetType().GetField("msgbox_text", Hidden)
-                            said.Add(If(message Is Nothing, f.Name, message.GetValue(f)))
-                            Dim answer As Object = If(said.Count > answers.Length, DialogResult.Cancel, answers(said.Count - 1))
-                            If TypeOf answer Is Action(Of Form) Then
-                                DirectCast(answer, Action(Of Form))(f)
-                                f.DialogResult = DialogResult.Cancel
-                            ElseIf TypeOf answer Is String Then
-                                f.Controls.OfType(Of TextBox).First.Text = answer
-                                f.DialogResult = DialogResult.OK
-                            Else
-                                f.DialogResult = answer
-                            End If
-                        End If
-                    Next
+                    open.RemoveWhere(Function(o) Not o.Visible)
+                    ' Only the dialog on top is answered: one that opens another waits for it.
+                    Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o.Modal AndAlso o.Visible)
+                    If f Is Nothing OrElse Not open.Add(f) Then Exit Sub
+                    Dim message As FieldInfo = f.GetType().GetField("msgbox_text", Hidden)
+                    said.Add(If(message Is Nothing, f.Name, message.GetValue(f)))
+                    Dim answer As Object = If(said.Count > answers.Length, DialogResult.Cancel, answers(said.Count - 1))
+                    If TypeOf answer Is Action(Of Form) Then
+                        f.DialogResult = DialogResult.None
+                        DirectCast(answer, Action(Of Form))(f)
+                        If f.DialogResult = DialogResult.None Then f.DialogResult = DialogResult.Cancel
+                    ElseIf TypeOf answer Is String Then
+                        ' An input box's text box, or a file dialog's empty file name box.
+                        Dim box As Control = f.Controls.OfType(Of TextBox).FirstOrDefault
+                        If box Is Nothing Then box = f.Controls.OfType(Of ComboBox).First(Function(c) c.Text.Length = 0)
+                        box.Text = answer
+                        f.AcceptButton.PerformClick()
+                    Else
+                        f.DialogResult = answer
+                    End If
                 End Sub
             t.Start()
             action()
