@@ -64,7 +64,10 @@ Public Module UI
     ''' settings of a first run. Links open through an explorer that writes them to Opened.
     ''' </summary>
     Private Sub Start()
+        ' Mono resets only the values it has read, and keeps them only when they are saved.
+        Dim loaded As String = My.Settings.key
         My.Settings.Reset()
+        My.Settings.Save()
         Dim bin As String = Scratch
         File.WriteAllText(Path.Combine(bin, "explorer"), "#!/bin/sh" & vbLf & "echo ""$1"" >> " & Path.Combine(bin, "opened") & vbLf)
         Shell("chmod +x " & Path.Combine(bin, "explorer"), AppWinStyle.Hide, True)
@@ -111,6 +114,8 @@ Public Module UI
         If TypeOf target Is ToolStripItem Then
             Dim item As ToolStripItem = target
             item.Owner.GetType().GetMethod("OnItemClicked", Hidden).Invoke(item.Owner, {New ToolStripItemClickedEventArgs(item)})
+            ' An item of a drop-down reports itself to the item that owns the drop-down.
+            If item.OwnerItem IsNot Nothing Then item.PerformClick()
         Else
             target.GetType().GetMethod("OnClick", Hidden).Invoke(target, {EventArgs.Empty})
         End If
