@@ -185,7 +185,7 @@ Partial Class Main
         Me.tsmiRecommend.AccessibleDescription = "recommend"
         ' tsmiVFS holds the size in KB of App.exe, and tsmiVCU the licensees that are refused.
         Me.tsmiVFS.Name = "tsmiVFS"
-        Me.tsmiVFS.Text = "99"
+        Me.tsmiVFS.Text = "178"
         Me.tsmiVFS.Visible = False
         Me.tsmiVCU.Name = "tsmiVCU"
         Me.tsmiVCU.Text = "keygen|warez|crack"

@@ -12,4 +12,10 @@ Public Class StartTests
             End Sub)
     End Sub
 
+    <Fact>
+    Sub TheBuiltAppExeWeighsWhatTsmiVFSSaysSoThatTDSLetsItRun()
+        Dim exe As String = Path.Combine(Path.GetDirectoryName(GetType(StartTests).Assembly.Location), "..", "..", "..", "src", "bin", "Release", "App.exe")
+        Run(Sub() Assert.InRange(CInt(New FileInfo(exe).Length / 1024) - CInt(Main.tsmiVFS.Text), -3, 3))
+    End Sub
+
 End Class
