@@ -66,10 +66,10 @@ Partial Public Class Main
 
         If My.Settings.hide_buttons Then tt.SetToolTip(lHideShow, GetWord("show_buttons")) Else tt.SetToolTip(lHideShow, GetWord("hide_buttons"))
 
-        ' An empty list gets the drag hint. A lone entry that is not an existing file is taken for
-        ' the hint and re-translated.
+        ' An empty list gets the drag hint. A lone entry that is neither an existing file nor an
+        ' existing folder is taken for the hint and re-translated.
         If lbFF.Items.Count < 1 Then lbFF.Items.Add(GetWord("sup_drag"))
-        If lbFF.Items.Count = 1 Then If Not FileIO.FileSystem.FileExists(lbFF.Items.Item(0).ToString) Then lbFF.Items.Item(0) = GetWord("sup_drag")
+        If lbFF.Items.Count = 1 Then If Not FileIO.FileSystem.FileExists(lbFF.Items.Item(0).ToString) AndAlso Not FileIO.FileSystem.DirectoryExists(lbFF.Items.Item(0).ToString) Then lbFF.Items.Item(0) = GetWord("sup_drag")
 
         ' Context menus live in the components container, not in Controls. Only their top-level
         ' items are translated.

@@ -6,8 +6,12 @@ Public Class LanguageTests
     Sub ALanguageFromTheMenuChangesMainAndTheOtherFormsAndIsKept()
         Run(Sub()
                 Dim item = Function(text As String) Main.cmsLangs.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = text)
+                Dim folder As String = Scratch
+                Main.lbFF.Items.Clear()
+                Main.lbFF.Items.Add(folder)
                 Click(item("Deutsch"))
                 Assert.Equal("Jetzt suchen", Main.lFind.Text)
+                Assert.Equal({folder}, Main.lbFF.Items.Cast(Of String))
                 Assert.True(DirectCast(item("Deutsch"), ToolStripMenuItem).Checked)
                 Dim title As String = Nothing
                 Answering(Sub() Click(Main.lAbout), New Action(Of Form)(Sub(f) title = f.Text))
