@@ -267,15 +267,15 @@ Partial Class Main
         Me.lLicType.Location = New System.Drawing.Point(68, 40)
         Me.lLicType.Name = "lLicType"
         Me.lLicType.Visible = False
-        BannerButton(Me.lHome, "lHome", "home", 370, 6)
-        BannerButton(Me.lHelp, "lHelp", "help", 442, 6)
-        BannerButton(Me.lLang, "lLang", "language", 514, 6)
-        BannerButton(Me.lThemes, "lThemes", "themes", 586, 6)
-        BannerButton(Me.lMore, "lMore", "more", 658, 6)
+        BannerButton(Me.lHome, "lHome", "home", 384, 6)
+        BannerButton(Me.lHelp, "lHelp", "help", 453, 6)
+        BannerButton(Me.lLang, "lLang", "language", 522, 6)
+        BannerButton(Me.lThemes, "lThemes", "themes", 591, 6)
+        BannerButton(Me.lMore, "lMore", "more", 660, 6)
         BannerButton(Me.lAbout, "lAbout", "about", 730, 6)
-        BannerButton(Me.lLicense, "lLicense", "license", 514, 38)
-        BannerButton(Me.lFB, "lFB", "facebook", 586, 38)
-        BannerButton(Me.lTwitter, "lTwitter", "twitter", 658, 38)
+        BannerButton(Me.lLicense, "lLicense", "license", 522, 38)
+        BannerButton(Me.lFB, "lFB", "facebook", 591, 38)
+        BannerButton(Me.lTwitter, "lTwitter", "twitter", 660, 38)
         BannerButton(Me.lVideo, "lVideo", "video", 730, 38)
         '
         'lDrives, pDrives
@@ -410,9 +410,9 @@ Partial Class Main
         'The lower buttons
         '
         BannerButton(Me.lReset, "lReset", "reset_all", 10, 560)
-        BannerButton(Me.lOpt, "lOpt", "options", 90, 560)
-        BannerButton(Me.lLoad, "lLoad", "load_list", 170, 560)
-        Me.lReset.Size = New System.Drawing.Size(76, 30)
+        BannerButton(Me.lOpt, "lOpt", "options", 125, 560)
+        BannerButton(Me.lLoad, "lLoad", "load_list", 240, 560)
+        Me.lReset.Size = New System.Drawing.Size(110, 30)
         Me.lOpt.Size = Me.lReset.Size
         Me.lLoad.Size = Me.lReset.Size
         Me.lHideShow.Cursor = System.Windows.Forms.Cursors.Hand
@@ -455,7 +455,7 @@ Partial Class Main
         l.ForeColor = System.Drawing.Color.White
         l.Location = New System.Drawing.Point(x, y)
         l.Name = name
-        l.Size = New System.Drawing.Size(68, 28)
+        l.Size = New System.Drawing.Size(66, 28)
         l.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
     End Sub
 

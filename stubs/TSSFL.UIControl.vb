@@ -11,14 +11,13 @@ Namespace TSSFL.UIControl
             _color = mouseOverColor
         End Sub
 
+        ''' <summary>
+        ''' The item under the pointer takes the given colour; any other item its own BackColor.
+        ''' </summary>
         Protected Overrides Sub OnRenderMenuItemBackground(e As ToolStripItemRenderEventArgs)
-            If e.Item.Selected AndAlso e.Item.Enabled Then
-                Using b As New SolidBrush(_color)
-                    e.Graphics.FillRectangle(b, New Rectangle(Point.Empty, e.Item.Size))
-                End Using
-            Else
-                MyBase.OnRenderMenuItemBackground(e)
-            End If
+            Using b As New SolidBrush(If(e.Item.Selected AndAlso e.Item.Enabled, _color, e.Item.BackColor))
+                e.Graphics.FillRectangle(b, New Rectangle(Point.Empty, e.Item.Size))
+            End Using
         End Sub
 
     End Class
