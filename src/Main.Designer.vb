@@ -80,6 +80,12 @@ Partial Class Main
         Me.tsmiCust = New System.Windows.Forms.ToolStripMenuItem()
         Me.tsmiEdit = New System.Windows.Forms.ToolStripMenuItem()
         Me.cmsLangs = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        ' Mono's ContextMenuStrip(container) leaves the menu out of the container, where
+        ' LoadLangText and SetTheme look for the menus.
+        Me.components.Add(Me.cmsMore)
+        Me.components.Add(Me.cmsLicense)
+        Me.components.Add(Me.cmsThemes)
+        Me.components.Add(Me.cmsLangs)
         Me.tBg = New System.Windows.Forms.Timer(Me.components)
         Me.tDS = New System.Windows.Forms.Timer(Me.components)
         Me.tLK = New System.Windows.Forms.Timer(Me.components)

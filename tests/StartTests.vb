@@ -5,6 +5,7 @@ Public Class StartTests
         Run(Sub()
                 Pump(Function() Main.lLicType.Visible)
                 Assert.Equal("Find now", Main.lFind.Text)
+                Assert.Equal("Check for a new version", Main.tsmiLatest.Text)
                 Assert.Equal(Color.FromArgb(93, 107, 153).ToArgb, Main.BackColor.ToArgb)
                 Assert.True(Main.rbExcept.Checked AndAlso Main.cbSystem.Checked AndAlso Main.cbCD.Checked AndAlso Main.cbNetwork.Checked)
                 Assert.Equal({True, True, True, True, False, False, False}, {Main.cbSG, Main.cbSH, Main.cbSL, Main.cbSM, Main.cbSS, Main.cbST, Main.cbSE}.Select(Function(c) c.Checked))
