@@ -422,9 +422,9 @@ Partial Class Main
         Me.lOpt.Size = Me.lReset.Size
         Me.lLoad.Size = Me.lReset.Size
         Me.lHideShow.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.lHideShow.Location = New System.Drawing.Point(370, 567)
+        Me.lHideShow.Location = New System.Drawing.Point(772, 582)
         Me.lHideShow.Name = "lHideShow"
-        Me.lHideShow.Size = New System.Drawing.Size(20, 20)
+        Me.lHideShow.Size = New System.Drawing.Size(16, 16)
         Me.lProgress.AutoSize = True
         Me.lProgress.BackColor = System.Drawing.Color.White
         Me.lProgress.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
