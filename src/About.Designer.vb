@@ -10,10 +10,6 @@ Partial Class About
     Friend WithEvents lLicenseType As System.Windows.Forms.Label
     Friend WithEvents bOK As System.Windows.Forms.Button
 
-    Public Sub New()
-        InitializeComponent()
-    End Sub
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(disposing As Boolean)
         Try

@@ -11,10 +11,6 @@ Partial Class CheckByPaths
     Friend WithEvents bCancel As System.Windows.Forms.Button
     Friend WithEvents fbd As System.Windows.Forms.FolderBrowserDialog
 
-    Public Sub New()
-        InitializeComponent()
-    End Sub
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(disposing As Boolean)
         Try

@@ -7,10 +7,6 @@ Partial Class DelProgress
     Friend WithEvents lFile As System.Windows.Forms.Label
     Friend WithEvents pbDel As System.Windows.Forms.ProgressBar
 
-    Public Sub New()
-        InitializeComponent()
-    End Sub
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(disposing As Boolean)
         Try

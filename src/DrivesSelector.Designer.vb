@@ -9,10 +9,6 @@ Partial Class DrivesSelector
     Friend WithEvents bOK As System.Windows.Forms.Button
     Friend WithEvents bCancel As System.Windows.Forms.Button
 
-    Public Sub New()
-        InitializeComponent()
-    End Sub
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(disposing As Boolean)
         Try

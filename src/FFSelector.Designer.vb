@@ -11,10 +11,6 @@ Partial Class FFSelector
     Friend WithEvents fbd As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents ofd As System.Windows.Forms.OpenFileDialog
 
-    Public Sub New()
-        InitializeComponent()
-    End Sub
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(disposing As Boolean)
         Try

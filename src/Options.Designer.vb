@@ -46,10 +46,6 @@ Partial Class Options
     Friend WithEvents bOK As System.Windows.Forms.Button
     Friend WithEvents bCancel As System.Windows.Forms.Button
 
-    Public Sub New()
-        InitializeComponent()
-    End Sub
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(disposing As Boolean)
         Try

@@ -35,10 +35,6 @@ Partial Class Result
     Friend WithEvents sfd As System.Windows.Forms.SaveFileDialog
     Friend WithEvents ofd As System.Windows.Forms.OpenFileDialog
 
-    Public Sub New()
-        InitializeComponent()
-    End Sub
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(disposing As Boolean)
         Try
