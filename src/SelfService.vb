@@ -502,6 +502,7 @@ AddFile:
         For Each fn As String In kvpFiles.Value    ' 本文件夹下文件集合
             ' Files deleted or moved since the scan are skipped rather than opened.
             If FileIO.FileSystem.FileExists(fn) Then
+                Err.Clear()
                 If My.Settings.full Then
                     fileStream = New FileStream(fn, FileMode.Open, FileAccess.Read, FileShare.Read, 8192)
                     MD5.ComputeHash(fileStream)
@@ -527,6 +528,8 @@ AddFile:
                 End If
 
                 fileStream.Close()
+                ' A file that could not be opened or read has no hash of its own and is left out.
+                If Err.Number <> 0 Then Continue For
 
                 cTHash = New StringBuilder
 

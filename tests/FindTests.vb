@@ -111,7 +111,7 @@ Public Class FindTests
     End Sub
 
     <Fact>
-    Sub WithFullOffLargeFilesAreComparedByTheBytesAt995()
+    Sub WithFullOffLargeFilesAreComparedByTheBytesAt995AndUnreadableOnesAreLeftOut()
         Run(Sub()
                 Dim root As String = Scratch
                 Dim content As New String("p"c, 1536 * 1024)
@@ -130,6 +130,10 @@ Public Class FindTests
                 Assert.Empty(compare())
                 My.Settings.full = True
                 My.Settings.basesize = 16
+                ' A file that cannot be opened is left out, not taken for a copy of the one before.
+                Using New FileStream(inside, FileMode.Open, FileAccess.Read, FileShare.None)
+                    Assert.Empty(compare())
+                End Using
             End Sub)
     End Sub
 
