@@ -82,7 +82,7 @@ Friend Module SelfService
             Loop
         End If
 
-        Dim excludes As String() = My.Settings.exclude.ToLower.Split("|")
+        Dim excludes As String() = My.Settings.exclude.ToLower.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries)
 
         Dim d As DirectoryInfo
         Dim fs As FileInfo()
@@ -309,7 +309,7 @@ AddFile:
             Return
         End If
 
-        Dim excludes As String() = My.Settings.exclude.ToLower.Split("|")
+        Dim excludes As String() = My.Settings.exclude.ToLower.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries)
 
         For Each s As String In excludes
             ' 如果文件夹属于排除列表，直接返回
