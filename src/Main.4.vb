@@ -411,7 +411,7 @@ erreur2:
             ' here. For example, "0000012345.0003" gives 12345 and "0000000000.0000" gives 0.
             Dim _size As Long = CLng(F.Key.Substring(0, F.Key.Length - 5))
             For Each s As String In F.Value
-                Dim currentFile As IWshRuntimeLibrary.File = New FileSystemObject().GetFile(s)
+                Dim currentFile As IWshRuntimeLibrary.File = If(FileIO.FileSystem.DirectoryExists(s), Nothing, New FileSystemObject().GetFile(s))
                 If _size = 0 Then GoTo jump1
                 ' Smart selection picks the one file per group to keep. Creation time decides
                 ' first: created "L" keeps the later file and "E" the earlier one. Only on equal
