@@ -269,12 +269,12 @@ Partial Public Class Main
                 cbNetwork.Checked = True
             ElseIf .sel_res = "A" Then
                 rbAll.Checked = True
-            ElseIf .sel_res.Contains("AE|") Then
+            ElseIf .sel_res.StartsWith("AE|") Then
                 rbExcept.Checked = True
                 cbSystem.Checked = .sel_res.Contains("S")
                 cbCD.Checked = .sel_res.Contains("C")
                 cbNetwork.Checked = .sel_res.Contains("N")
-            ElseIf .sel_res.Contains("OD|") Then
+            ElseIf .sel_res.StartsWith("OD|") Then
                 rbSpecify.Checked = True
 
                 tbDrives.Text = String.Empty
@@ -301,7 +301,7 @@ Partial Public Class Main
                 Next
                 ' Removes the trailing ", " left by the loop.
                 If tbDrives.Text.Length > 0 Then tbDrives.Text = tbDrives.Text.Substring(0, tbDrives.Text.Length - 2)
-            ElseIf .sel_res.Contains("OF|") Then
+            ElseIf .sel_res.StartsWith("OF|") Then
                 rbFF.Checked = True
 
                 lbFF.Items.Clear()
