@@ -10,7 +10,7 @@ Partial Public Class Main
 
 #Region "Interface"
 
-    Private Sub Resources_CheckedChanged(sender As Object, e As EventArgs) Handles rbAll.CheckedChanged, rbExcept.CheckedChanged, rbSpecify.CheckedChanged
+    Private Sub Resources_CheckedChanged(sender As Object, e As EventArgs) Handles rbAll.CheckedChanged, rbExcept.CheckedChanged, rbSpecify.CheckedChanged, rbFF.CheckedChanged
         ' Errors are swallowed everywhere except when startPath ends in "Debug", where they
         ' surface; every handler in this form starts this way.
         If Not startPath Like "*Debug" Then On Error Resume Next

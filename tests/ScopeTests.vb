@@ -29,6 +29,7 @@ Public Class ScopeTests
                 restarted.tDS.Stop()
                 restarted.Show()
                 Assert.True(restarted.rbFF.Checked)
+                Assert.Equal(Color.FromArgb(0, 174, 29), restarted.rbFF.ForeColor)
                 Assert.Equal({a, b, c}, restarted.lbFF.Items.Cast(Of String))
                 restarted.Hide()
 
