@@ -287,7 +287,7 @@ Partial Public Class Main
         ' form one group under the key "0000000000.0000". They are removed from scannedResult so
         ' the loop below never compares them.
         If cbSE.Checked AndAlso scannedResult.ContainsKey(0) Then
-            comparedResult.Add("0000000000.0000", scannedResult(0))
+            comparedResult.Add("0000000000.0000", scannedResult(0).Distinct.ToList)
             scannedResult.Remove(0)
         End If
         For Each Fn As KeyValuePair(Of Long, List(Of String)) In scannedResult

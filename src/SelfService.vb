@@ -499,7 +499,7 @@ AddFile:
         Dim cTHash As StringBuilder
         Dim cT As Integer
 
-        For Each fn As String In kvpFiles.Value    ' 本文件夹下文件集合
+        For Each fn As String In kvpFiles.Value.Distinct    ' 本文件夹下文件集合
             ' Files deleted or moved since the scan are skipped rather than opened.
             If FileIO.FileSystem.FileExists(fn) Then
                 Err.Clear()

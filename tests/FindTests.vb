@@ -10,6 +10,10 @@ Public Class FindTests
                                  scanned = Result.lSScanned.Text
                                  found = Result.lSFound.Text
                              End Sub)
+                ' Files listed beside the folder that holds them are scanned twice but stay one file each.
+                FFSelector.AddPaths({Path.Combine(root, "a/u.txt"), Path.Combine(root, "a/e1.txt")})
+                Dim again As List(Of String) = Nothing
+                Answering(Sub() Click(Main.lFind), New Action(Of Form)(Sub(f) again = UI.Rows(root)))
                 Press(Main, Keys.Control Or Keys.R)
                 ' Groups run from the largest size down; in each, every copy is checked but the
                 ' keeper: the latest created, then the shorter path; empty ones stay unchecked.
@@ -21,6 +25,8 @@ Public Class FindTests
                 Assert.Equal("59 KB, 10 files, 6 folders", scanned)
                 Assert.Equal("59 KB, 8 duplicate files, 3 groups", found)
                 Assert.Equal("S", Main.lFind.Tag)
+                again.Sort()
+                Assert.Equal(rows, again)
             End Sub)
     End Sub
 
