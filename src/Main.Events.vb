@@ -284,9 +284,9 @@ Partial Public Class Main
 
 #End Region
 
-#Region "cmsHelp_ItemClicked"
+#Region "cmsMore_ItemClicked"
 
-    Private Sub cmsHelp_ItemClicked(sender As Object,
+    Private Sub cmsMore_ItemClicked(sender As Object,
                                     e As ToolStripItemClickedEventArgs) _
     Handles cmsMore.ItemClicked
 

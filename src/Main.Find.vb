@@ -45,7 +45,7 @@ Partial Public Class Main
            cbST.Checked = False AndAlso
            cbSE.Checked = False Then
             MsgBox(GetWord("sel_size1"), MsgBoxStyle.Information)
-            GoTo étape2
+            GoTo restoreUI
         End If
         ' The specified-types option counts only when its text box is not empty.
         If cbTAu.Checked = False AndAlso
@@ -58,7 +58,7 @@ Partial Public Class Main
            cbTNoExt.Checked = False AndAlso
            (cbTS.Checked = False OrElse tbTS.Text.Length <= 0) Then
             MsgBox(GetWord("sel_type1"), MsgBoxStyle.Information)
-            GoTo étape2
+            GoTo restoreUI
         End If
 
         Dim includedList As New List(Of String)
@@ -69,7 +69,7 @@ Partial Public Class Main
             ' or a trailing dot, is rejected.
             specifiedExts = tbTS.Text.Trim.ToLower
             If specifiedExts.Length < 2 Then
-                GoTo erreur
+                GoTo wrongSpecified
             Else
                 If specifiedExts.Contains("\") OrElse
                     specifiedExts.Contains("/") OrElse
@@ -82,20 +82,20 @@ Partial Public Class Main
                     specifiedExts.Contains(">") Then
                     MsgBox(GetWord("invalid_char2"), MsgBoxStyle.Information)
                     tbTS.Select()
-                    GoTo étape2
+                    GoTo restoreUI
                 Else
                     If specifiedExts.Substring(0, 1) <> "." Then
-                        GoTo erreur
+                        GoTo wrongSpecified
                     Else
                         Dim exts2() As String = specifiedExts.Substring(1).Split(".")
                         For Each _ext As String In exts2
-                            If _ext.Trim.Length < 1 Then GoTo erreur
+                            If _ext.Trim.Length < 1 Then GoTo wrongSpecified
                             ' The same extension entered twice is refused rather than silently
                             ' merged.
                             If includedList.Contains(_ext) Then
                                 MsgBox(GetWord("repeat_ext") & vbNewLine & _ext, MsgBoxStyle.Information)
                                 tbTS.Select()
-                                GoTo étape2
+                                GoTo restoreUI
                             Else
                                 includedList.Add(_ext)
                             End If
@@ -112,7 +112,7 @@ Partial Public Class Main
         If cbTE.Checked Then
             excludedExts = tbTE.Text.Trim.ToLower
             If excludedExts.Length < 2 Then
-                GoTo erreur2
+                GoTo wrongExcluded
             Else
                 If excludedExts.Contains("\") OrElse
                     excludedExts.Contains("/") OrElse
@@ -125,18 +125,18 @@ Partial Public Class Main
                     excludedExts.Contains(">") Then
                     MsgBox(GetWord("invalid_char2"), MsgBoxStyle.Information)
                     tbTE.Select()
-                    GoTo étape2
+                    GoTo restoreUI
                 Else
                     If excludedExts.Substring(0, 1) <> "." Then
-                        GoTo erreur2
+                        GoTo wrongExcluded
                     Else
                         Dim exts2() As String = excludedExts.Substring(1).Split(".")
                         For Each _ext As String In exts2
-                            If _ext.Trim.Length < 1 Then GoTo erreur2
+                            If _ext.Trim.Length < 1 Then GoTo wrongExcluded
                             If excludedList.Contains(_ext) Then
                                 MsgBox(GetWord("repeat_ext") & vbNewLine & _ext, MsgBoxStyle.Information)
                                 tbTE.Select()
-                                GoTo étape2
+                                GoTo restoreUI
                             Else
                                 excludedList.Add(_ext)
                             End If
@@ -154,7 +154,7 @@ Partial Public Class Main
                     If str1 = str2 Then
                         MsgBox(GetWord("specified_has_excluded"), MsgBoxStyle.Information)
                         tbTE.Select()
-                        GoTo étape2
+                        GoTo restoreUI
                     End If
                 Next
             Next
@@ -163,13 +163,13 @@ Partial Public Class Main
         If rbSpecify.Checked Then
             If tbDrives.Text.Length < 1 Then
                 MsgBox(GetWord("sel_drive1"), MsgBoxStyle.Information)
-                GoTo étape2
+                GoTo restoreUI
             End If
         ElseIf rbFF.Checked Then
             ClearDragHint()
             If lbFF.Items.Count < 1 Then
                 MsgBox(GetWord("sel_ff1"), MsgBoxStyle.Information)
-                GoTo étape2
+                GoTo restoreUI
             End If
         End If
 
@@ -372,18 +372,18 @@ Partial Public Class Main
         End With
         Exit Sub
 
-' A malformed list is replaced by the box's tooltip text and focused. erreur jumps to étape2,
-' while erreur2 simply falls through to it.
-erreur:
+' A malformed list is replaced by the box's tooltip text and focused. wrongSpecified jumps to
+' restoreUI, while wrongExcluded simply falls through to it.
+wrongSpecified:
         MsgBox(GetWord("wrong_ext"), MsgBoxStyle.Information)
         tbTS.Text = tt.GetToolTip(tbTS)
         tbTS.Select()
-        GoTo étape2
-erreur2:
+        GoTo restoreUI
+wrongExcluded:
         MsgBox(GetWord("wrong_ext"), MsgBoxStyle.Information)
         tbTE.Text = tt.GetToolTip(tbTE)
         tbTE.Select()
-étape2:
+restoreUI:
         RestoreMainUI()
     End Sub
 
@@ -400,11 +400,11 @@ erreur2:
         Result.tlv.BeginUpdate()
         For Each F As KeyValuePair(Of String, List(Of String)) In finalResult
             Dim _CTime As DateTime = Nothing
-            ' level0 and level1 hold the parent path and name lengths of the current keeper.
-            ' level0 = 0 means no keeper has been chosen yet for this group.
-            Dim level0, level1 As Integer
-            level0 = 0
-            level1 = 0
+            ' keptPathLength and keptNameLength hold the parent path and name lengths of the current
+            ' keeper. keptPathLength = 0 means no keeper has been chosen yet for this group.
+            Dim keptPathLength, keptNameLength As Integer
+            keptPathLength = 0
+            keptNameLength = 0
             Dim _File As String = String.Empty
             Dim _item As ListViewItem
             ' Group keys are the size digits followed by a five-character suffix, which is cut off
@@ -412,64 +412,64 @@ erreur2:
             Dim _size As Long = CLng(F.Key.Substring(0, F.Key.Length - 5))
             For Each s As String In F.Value
                 Dim currentFile As IWshRuntimeLibrary.File = If(FileIO.FileSystem.DirectoryExists(s), Nothing, New FileSystemObject().GetFile(s))
-                If _size = 0 Then GoTo jump1
+                If _size = 0 Then GoTo listItem
                 ' Smart selection picks the one file per group to keep. Creation time decides
                 ' first: created "L" keeps the later file and "E" the earlier one. Only on equal
                 ' times does parent path length decide (path "S" or "L"), then name length (name
                 ' "S" or "L"). Any other setting value keeps the earlier candidate.
                 If My.Settings.smart Then
-                    If level0 = 0 Then
+                    If keptPathLength = 0 Then
                         _CTime = currentFile.DateCreated
-                        level0 = currentFile.ParentFolder.Path.Length
-                        level1 = currentFile.Name.Length
+                        keptPathLength = currentFile.ParentFolder.Path.Length
+                        keptNameLength = currentFile.Name.Length
                         _File = s
                     ElseIf currentFile.DateCreated > _CTime Then
                         If My.Settings.created = "L" Then
                             _CTime = currentFile.DateCreated
-                            level0 = currentFile.ParentFolder.Path.Length
-                            level1 = currentFile.Name.Length
+                            keptPathLength = currentFile.ParentFolder.Path.Length
+                            keptNameLength = currentFile.Name.Length
                             _File = s
                         End If
                     ElseIf currentFile.DateCreated < _CTime Then
                         If My.Settings.created = "E" Then
                             _CTime = currentFile.DateCreated
-                            level0 = currentFile.ParentFolder.Path.Length
-                            level1 = currentFile.Name.Length
+                            keptPathLength = currentFile.ParentFolder.Path.Length
+                            keptNameLength = currentFile.Name.Length
                             _File = s
                         End If
                     Else
-                        If currentFile.ParentFolder.Path.Length < level0 Then
+                        If currentFile.ParentFolder.Path.Length < keptPathLength Then
                             If My.Settings.path = "S" Then
                                 _CTime = currentFile.DateCreated
-                                level0 = currentFile.ParentFolder.Path.Length
-                                level1 = currentFile.Name.Length
+                                keptPathLength = currentFile.ParentFolder.Path.Length
+                                keptNameLength = currentFile.Name.Length
                                 _File = s
                             End If
-                        ElseIf currentFile.ParentFolder.Path.Length > level0 Then
+                        ElseIf currentFile.ParentFolder.Path.Length > keptPathLength Then
                             If My.Settings.path = "L" Then
                                 _CTime = currentFile.DateCreated
-                                level0 = currentFile.ParentFolder.Path.Length
-                                level1 = currentFile.Name.Length
+                                keptPathLength = currentFile.ParentFolder.Path.Length
+                                keptNameLength = currentFile.Name.Length
                                 _File = s
                             End If
-                        ElseIf currentFile.Name.Length < level1 Then
+                        ElseIf currentFile.Name.Length < keptNameLength Then
                             If My.Settings.name = "S" Then
                                 _CTime = currentFile.DateCreated
-                                level0 = currentFile.ParentFolder.Path.Length
-                                level1 = currentFile.Name.Length
+                                keptPathLength = currentFile.ParentFolder.Path.Length
+                                keptNameLength = currentFile.Name.Length
                                 _File = s
                             End If
-                        ElseIf currentFile.Name.Length > level1 Then
+                        ElseIf currentFile.Name.Length > keptNameLength Then
                             If My.Settings.name = "L" Then
                                 _CTime = currentFile.DateCreated
-                                level0 = currentFile.ParentFolder.Path.Length
-                                level1 = currentFile.Name.Length
+                                keptPathLength = currentFile.ParentFolder.Path.Length
+                                keptNameLength = currentFile.Name.Length
                                 _File = s
                             End If
                         End If
                     End If
                 End If
-jump1:
+listItem:
                 If FileIO.FileSystem.DirectoryExists(s) Then
                     Dim currentDir As Folder = New FileSystemObject().GetFolder(s)
                     _item = Result.tlv.Items.Add(currentDir.Name)

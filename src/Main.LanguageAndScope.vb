@@ -208,7 +208,7 @@ Partial Public Class Main
         If Not startPath Like "*Debug" Then On Error Resume Next
         ' The previous code is kept so the interface is reloaded only when the language actually
         ' changes.
-        Dim tmp As String = My.Settings.lang
+        Dim oldLang As String = My.Settings.lang
         cmsLangs.Visible = False
 
         Select Case e.ClickedItem.Text
@@ -235,7 +235,7 @@ Partial Public Class Main
 
         My.Settings.Save()
 
-        If Not tmp = My.Settings.lang Then
+        If Not oldLang = My.Settings.lang Then
             ' Loads langs\<code>.xml from startPath. For example, "pt_br" loads langs\pt_br.xml.
             xd.Load(startPath & "\langs\" & My.Settings.lang & ".xml")
             xeL = xd("LANG_TEXT")

@@ -172,7 +172,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub lbFF_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lbFF.DragDrop
-        Dim drct As Boolean
+        Dim added As Boolean
         If Not Declarer.startPath Like "*Debug" Then
             On Error Resume Next
         End If
@@ -188,13 +188,13 @@ Partial Public Class Main
                     End If
                 Next
                 lbFF.Items.Add(strFile)
-                drct = True
+                added = True
 Nxt_File:
             Next
         End If
         ' rbFF is selected only if at least one new path was added. A drop made up only of
         ' duplicates leaves it unchanged.
-        If drct Then rbFF.Checked = True
+        If added Then rbFF.Checked = True
     End Sub
 
     ''' <summary>

@@ -210,41 +210,41 @@ Friend Module SelfService
 
             Else
                 ' Any checked category whose list holds the extension accepts the file by jumping
-                ' to Renamed. If none matches, the custom list decides, and with the custom option
-                ' unchecked the file is rejected.
+                ' to TypeMatched. If none matches, the custom list decides, and with the custom
+                ' option unchecked the file is rejected.
                 If Main.cbTAu.Checked = True Then
                     If My.Settings.audio_types.Contains(e) Then
-                        GoTo Renamed
+                        GoTo TypeMatched
                     End If
                 End If
 
                 If Main.cbTV.Checked = True Then
                     If My.Settings.video_types.Contains(e) Then
-                        GoTo Renamed
+                        GoTo TypeMatched
                     End If
                 End If
 
                 If Main.cbTD.Checked = True Then
                     If My.Settings.doc_types.Contains(e) Then
-                        GoTo Renamed
+                        GoTo TypeMatched
                     End If
                 End If
 
                 If Main.cbTI.Checked = True Then
                     If My.Settings.image_types.Contains(e) Then
-                        GoTo Renamed
+                        GoTo TypeMatched
                     End If
                 End If
 
                 If Main.cbTAp.Checked = True Then
                     If My.Settings.app_types.Contains(e) Then
-                        GoTo Renamed
+                        GoTo TypeMatched
                     End If
                 End If
 
                 If Main.cbTC.Checked = True Then
                     If My.Settings.comed_types.Contains(e) Then
-                        GoTo Renamed
+                        GoTo TypeMatched
                     End If
                 End If
 
@@ -254,7 +254,7 @@ Friend Module SelfService
                     ' category lists.
                     If e.Length > 2 Then
                         If Not (My.Settings.audio_types & My.Settings.video_types & My.Settings.doc_types & My.Settings.image_types & My.Settings.app_types & My.Settings.comed_types).Contains(e) Then
-                            GoTo Renamed
+                            GoTo TypeMatched
                         End If
                     End If
                 End If
@@ -268,7 +268,7 @@ Friend Module SelfService
                 Else
                     Continue For
                 End If
-Renamed:
+TypeMatched:
             End If
 
             ' 排除
@@ -400,37 +400,37 @@ AddFile:
         Else
             If Main.cbTAu.Checked = True Then
                 If My.Settings.audio_types.Contains(e) Then
-                    GoTo Renamed
+                    GoTo TypeMatched
                 End If
             End If
 
             If Main.cbTV.Checked = True Then
                 If My.Settings.video_types.Contains(e) Then
-                    GoTo Renamed
+                    GoTo TypeMatched
                 End If
             End If
 
             If Main.cbTD.Checked = True Then
                 If My.Settings.doc_types.Contains(e) Then
-                    GoTo Renamed
+                    GoTo TypeMatched
                 End If
             End If
 
             If Main.cbTI.Checked = True Then
                 If My.Settings.image_types.Contains(e) Then
-                    GoTo Renamed
+                    GoTo TypeMatched
                 End If
             End If
 
             If Main.cbTAp.Checked = True Then
                 If My.Settings.app_types.Contains(e) Then
-                    GoTo Renamed
+                    GoTo TypeMatched
                 End If
             End If
 
             If Main.cbTC.Checked = True Then
                 If My.Settings.comed_types.Contains(e) Then
-                    GoTo Renamed
+                    GoTo TypeMatched
                 End If
             End If
 
@@ -438,7 +438,7 @@ AddFile:
             If Main.cbTExt.Checked = True Then
                 If e.Length > 2 Then
                     If Not (My.Settings.audio_types & My.Settings.video_types & My.Settings.doc_types & My.Settings.image_types & My.Settings.app_types & My.Settings.comed_types).Contains(e) Then
-                        GoTo Renamed
+                        GoTo TypeMatched
                     End If
                 End If
             End If
@@ -453,7 +453,7 @@ AddFile:
                 Return
             End If
 
-Renamed:
+TypeMatched:
         End If
 
         ' 排除
@@ -576,31 +576,31 @@ AddFile:
             On Error Resume Next
         End If
 
-        Dim permaLink As String = String.Empty
+        Dim sizeText As String = String.Empty
 
         Select Case originalSize
             ' Examples: 5,242,880 gives "5 MB" and 1,610,612,736 gives "1.5 GB".
             Case Is >= 1099511627776L
-                permaLink = Format(originalSize / 1024 / 1024 / 1024 / 1024, "#,0.###") & " TB"
+                sizeText = Format(originalSize / 1024 / 1024 / 1024 / 1024, "#,0.###") & " TB"
 
             Case 1073741824 To 1099511627775
-                permaLink = Format(originalSize / 1024 / 1024 / 1024, "#,0.##") & " GB"
+                sizeText = Format(originalSize / 1024 / 1024 / 1024, "#,0.##") & " GB"
 
             Case 1048576 To 1073741823
-                permaLink = Format(originalSize / 1024 / 1024, "#,0.#") & " MB"
+                sizeText = Format(originalSize / 1024 / 1024, "#,0.#") & " MB"
 
             Case 1024 To 1048575
-                permaLink = Format(originalSize / 1024, "#,0") & " KB"
+                sizeText = Format(originalSize / 1024, "#,0") & " KB"
 
             ' Exactly 1 takes the singular word; every other value below 1024 takes the plural.
             Case Is <> 1
-                permaLink = Format(originalSize, "#,0") + GetWord("bytes")
+                sizeText = Format(originalSize, "#,0") + GetWord("bytes")
 
             Case Else
-                permaLink = Format(originalSize, "#,0") + GetWord("byte")
+                sizeText = Format(originalSize, "#,0") + GetWord("byte")
         End Select
 
-        Return permaLink
+        Return sizeText
     End Function
 
     ''' <summary>
