@@ -11,8 +11,7 @@ Public Module Declarer
 
         Public Overrides Function Compare(ByVal x As String, ByVal y As String) As Integer
             ' With y passed first, a null sorts after every non-null string instead of before it.
-            Dim intResult As Integer = Comparer(Of String).Default.Compare(y, x)
-            Return intResult
+            Return Comparer(Of String).Default.Compare(y, x)
         End Function
     End Class
 

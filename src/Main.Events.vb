@@ -416,8 +416,8 @@ Partial Public Class Main
 
         HideShowButtons()
 
-        Me.Text = "Duplicate File Finder Plus"
-        lEFN.Text = "Duplicate File Finder Plus v21.0"
+        Me.Text = EFN
+        lEFN.Text = EFN & " v" & MAIN_VER
 
         ' 0.382 places the window above and left of centre. For example, a working width of 1920
         ' and a form 800 wide gives 1120 * 0.382 = 427.84, and assigning to Left rounds this to

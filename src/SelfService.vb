@@ -19,9 +19,9 @@ Friend Module SelfService
             ' Only a reply of 3 to 9 characters is treated as a version. Anything else, such as an
             ' error page, is reported like a failed connection.
             If latestVer.Length > 2 AndAlso latestVer.Length < 10 Then
-                ' Any reply other than "21.0" counts as a new version. The comparison is by
+                ' Any reply other than MAIN_VER counts as a new version. The comparison is by
                 ' string, not by number.
-                If latestVer <> "21.0" Then
+                If latestVer <> MAIN_VER Then
                     If MsgBox(GetWord("new_ver_found"), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + vbMsgBoxSetForeground) = MsgBoxResult.Ok Then
                         ' 打开下载链接
                         Select Case My.Settings.lang
