@@ -88,20 +88,20 @@ Partial Public Class Main
         tsmiEdit.Text = GetWord(tsmiEdit.AccessibleDescription)
 
         ' Translated texts change widths, so positions are recomputed after the texts are set. The
-        ' gaps are 9 and 18 pixels.
-        cbCD.Left = cbSystem.Left + cbSystem.Width + 9
-        cbNetwork.Left = cbCD.Left + cbCD.Width + 9
+        ' gaps are BS (9 pixels) and 18 pixels.
+        cbCD.Left = cbSystem.Left + cbSystem.Width + BS
+        cbNetwork.Left = cbCD.Left + cbCD.Width + BS
 
         llSelDrives.Left = tbDrives.Left + tbDrives.Width - llSelDrives.Width
         llSelFF.Left = llSelDrives.Left
-        llClsFF.Left = llSelFF.Left - 9 - llClsFF.Width
+        llClsFF.Left = llSelFF.Left - BS - llClsFF.Width
 
         ' Both text boxes start after the wider of the two check boxes. For example, with cbTS 80
         ' wide and cbTE 95 wide, tbTS.Left is cbTS.Left + 95.
         Dim pos As Integer = cbTS.Width
         If cbTE.Width > pos Then pos = cbTE.Width
         tbTS.Left = cbTS.Left + pos
-        tbTS.Width = pTypes.Width - 9 - tbTS.Left
+        tbTS.Width = pTypes.Width - BS - tbTS.Left
         tbTE.Left = tbTS.Left
         tbTE.Width = tbTS.Width
 
@@ -122,9 +122,9 @@ Partial Public Class Main
         cbTI.Left = cbTV.Left
         cbTC.Left = cbTV.Left
 
-        llResetRes.Left = lDrives.Left + lDrives.Width - 9 - llResetRes.Width
+        llResetRes.Left = lDrives.Left + lDrives.Width - BS - llResetRes.Width
         llResetSizes.Left = llResetRes.Left
-        llResetTypes.Left = lTypes.Left + lTypes.Width - 9 - llResetTypes.Width
+        llResetTypes.Left = lTypes.Left + lTypes.Width - BS - llResetTypes.Width
 
         ' The menu is rebuilt on every call, so no old check mark survives. Language names stay in
         ' their own script. These exact texts are matched both below and in cmsLangs_ItemClicked.

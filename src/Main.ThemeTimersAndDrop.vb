@@ -101,15 +101,15 @@ Partial Public Class Main
         Else
             lHideShow.Image = My.Resources.shrink16
             tt.SetToolTip(lHideShow, SelfService.GetWord("hide_buttons"))
-            pSize.Top = lReset.Top - 9 - pSize.Height
+            pSize.Top = lReset.Top - BS - pSize.Height
         End If
         ' Each line below builds on the one before, starting from pSize.Top, so this order must be
         ' kept.
         lSizes.Top = pSize.Top - lSizes.Height
         llResetSizes.Top = lSizes.Top + 7
-        pDrives.Height = lSizes.Top - 9 - pDrives.Top
-        lbFF.Height = pDrives.Height - lbFF.Top - 9 - 2
-        lBorder.Height = pDrives.Height - lBorder.Top - 9
+        pDrives.Height = lSizes.Top - BS - pDrives.Top
+        lbFF.Height = pDrives.Height - lbFF.Top - BS - 2
+        lBorder.Height = pDrives.Height - lBorder.Top - BS
     End Sub
 
     Private Sub tDS_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tDS.Tick
