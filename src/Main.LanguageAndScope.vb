@@ -131,22 +131,22 @@ Partial Public Class Main
         With cmsLangs
             'Not for translation.
             .Items.Clear()
-            .Items.Add("Deutsch") 'German
-            .Items.Add("English") 'English
-            .Items.Add("Español (Colombia)") 'Colombian Spanish
-            .Items.Add("Français") 'French
-            .Items.Add("Italiano") 'Italian
-            .Items.Add("Magyar") 'Hungarian
-            .Items.Add("Polski") 'Polish
-            .Items.Add("Português (Brasil)") 'Brazilian Portuguese
-            .Items.Add("Slovenščina") 'Slovenian
-            .Items.Add("Suomi") 'Finnish
-            .Items.Add("Türkçe") 'Turkish
-            .Items.Add("Русский") 'Russian
-            .Items.Add("Українська") 'Ukrainian
-            .Items.Add("한국어") 'Korean
-            .Items.Add("简体中文") 'Simplified Chinese
-            .Items.Add("繁體中文") 'Traditional Chinese
+            .Items.Add(DE) 'German
+            .Items.Add(EN) 'English
+            .Items.Add(ES_CO) 'Colombian Spanish
+            .Items.Add(FR) 'French
+            .Items.Add(IT) 'Italian
+            .Items.Add(HU) 'Hungarian
+            .Items.Add(PL) 'Polish
+            .Items.Add(PT_BR) 'Brazilian Portuguese
+            .Items.Add(SL) 'Slovenian
+            .Items.Add(FI) 'Finnish
+            .Items.Add(TR) 'Turkish
+            .Items.Add(RU) 'Russian
+            .Items.Add(UK) 'Ukrainian
+            .Items.Add(KO) 'Korean
+            .Items.Add(SC) 'Simplified Chinese
+            .Items.Add(TC) 'Traditional Chinese
             ' "-" becomes a separator, which the TypeOf tests skip.
             .Items.Add("-")
             .Items.Add(GetWord("free_key"))
@@ -167,22 +167,22 @@ Partial Public Class Main
                 tsmi = DirectCast(itm, ToolStripMenuItem)
                 ' The setting codes here must match those assigned in cmsLangs_ItemClicked and the
                 ' XML file names under langs.
-                If (My.Settings.lang = "en" AndAlso tsmi.Text = "English") OrElse _
-                    (My.Settings.lang = "sc" AndAlso tsmi.Text = "简体中文") OrElse _
-                    (My.Settings.lang = "it" AndAlso tsmi.Text = "Italiano") OrElse _
-                    (My.Settings.lang = "de" AndAlso tsmi.Text = "Deutsch") OrElse _
-                    (My.Settings.lang = "fr" AndAlso tsmi.Text = "Français") OrElse _
-                    (My.Settings.lang = "hu" AndAlso tsmi.Text = "Magyar") OrElse _
-                    (My.Settings.lang = "es_co" AndAlso tsmi.Text = "Español (Colombia)") OrElse _
-                    (My.Settings.lang = "fi" AndAlso tsmi.Text = "Suomi") OrElse _
-                    (My.Settings.lang = "uk" AndAlso tsmi.Text = "Українська") OrElse _
-                    (My.Settings.lang = "sl" AndAlso tsmi.Text = "Slovenščina") OrElse _
-                    (My.Settings.lang = "ru" AndAlso tsmi.Text = "Русский") OrElse _
-                    (My.Settings.lang = "tr" AndAlso tsmi.Text = "Türkçe") OrElse _
-                    (My.Settings.lang = "pl" AndAlso tsmi.Text = "Polski") OrElse _
-                    (My.Settings.lang = "pt_br" AndAlso tsmi.Text = "Português (Brasil)") OrElse _
-                    (My.Settings.lang = "ko" AndAlso tsmi.Text = "한국어") OrElse _
-                    (My.Settings.lang = "tc" AndAlso tsmi.Text = "繁體中文") Then
+                If (My.Settings.lang = "en" AndAlso tsmi.Text = EN) OrElse _
+                    (My.Settings.lang = "sc" AndAlso tsmi.Text = SC) OrElse _
+                    (My.Settings.lang = "it" AndAlso tsmi.Text = IT) OrElse _
+                    (My.Settings.lang = "de" AndAlso tsmi.Text = DE) OrElse _
+                    (My.Settings.lang = "fr" AndAlso tsmi.Text = FR) OrElse _
+                    (My.Settings.lang = "hu" AndAlso tsmi.Text = HU) OrElse _
+                    (My.Settings.lang = "es_co" AndAlso tsmi.Text = ES_CO) OrElse _
+                    (My.Settings.lang = "fi" AndAlso tsmi.Text = FI) OrElse _
+                    (My.Settings.lang = "uk" AndAlso tsmi.Text = UK) OrElse _
+                    (My.Settings.lang = "sl" AndAlso tsmi.Text = SL) OrElse _
+                    (My.Settings.lang = "ru" AndAlso tsmi.Text = RU) OrElse _
+                    (My.Settings.lang = "tr" AndAlso tsmi.Text = TR) OrElse _
+                    (My.Settings.lang = "pl" AndAlso tsmi.Text = PL) OrElse _
+                    (My.Settings.lang = "pt_br" AndAlso tsmi.Text = PT_BR) OrElse _
+                    (My.Settings.lang = "ko" AndAlso tsmi.Text = KO) OrElse _
+                    (My.Settings.lang = "tc" AndAlso tsmi.Text = TC) Then
                     tsmi.Checked = True
                     fnd = True
                     Exit For
@@ -195,7 +195,7 @@ Partial Public Class Main
             For Each itm As Object In cmsLangs.Items
                 If TypeOf itm Is ToolStripMenuItem Then
                     tsmi = DirectCast(itm, ToolStripMenuItem)
-                    If tsmi.Text = "English" Then
+                    If tsmi.Text = EN Then
                         tsmi.Checked = True
                         Exit For
                     End If
@@ -212,22 +212,22 @@ Partial Public Class Main
         cmsLangs.Visible = False
 
         Select Case e.ClickedItem.Text
-            Case "English" : My.Settings.lang = "en"
-            Case "Slovenščina" : My.Settings.lang = "sl"
-            Case "Français" : My.Settings.lang = "fr"
-            Case "Deutsch" : My.Settings.lang = "de"
-            Case "한국어" : My.Settings.lang = "ko"
-            Case "Suomi" : My.Settings.lang = "fi"
-            Case "Italiano" : My.Settings.lang = "it"
-            Case "Русский" : My.Settings.lang = "ru"
-            Case "Magyar" : My.Settings.lang = "hu"
-            Case "Español (Colombia)" : My.Settings.lang = "es_co"
-            Case "Українська" : My.Settings.lang = "uk"
-            Case "Polski" : My.Settings.lang = "pl"
-            Case "Português (Brasil)" : My.Settings.lang = "pt_br"
-            Case "简体中文" : My.Settings.lang = "sc"
-            Case "繁體中文" : My.Settings.lang = "tc"
-            Case "Türkçe" : My.Settings.lang = "tr"
+            Case EN : My.Settings.lang = "en"
+            Case SL : My.Settings.lang = "sl"
+            Case FR : My.Settings.lang = "fr"
+            Case DE : My.Settings.lang = "de"
+            Case KO : My.Settings.lang = "ko"
+            Case FI : My.Settings.lang = "fi"
+            Case IT : My.Settings.lang = "it"
+            Case RU : My.Settings.lang = "ru"
+            Case HU : My.Settings.lang = "hu"
+            Case ES_CO : My.Settings.lang = "es_co"
+            Case UK : My.Settings.lang = "uk"
+            Case PL : My.Settings.lang = "pl"
+            Case PT_BR : My.Settings.lang = "pt_br"
+            Case SC : My.Settings.lang = "sc"
+            Case TC : My.Settings.lang = "tc"
+            Case TR : My.Settings.lang = "tr"
             ' The last item opens the translation resource and leaves the language unchanged, so
             ' nothing is reloaded.
             Case GetWord("free_key") : OpenRes(My.Settings.u_translate)
